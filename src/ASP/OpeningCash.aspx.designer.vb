@@ -111,6 +111,10 @@ Namespace ASP
             listboxLink = __BuildControl__control9()
             parser.AddParsedSubObject(listboxLink)
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "   " & vbCrLf & "  " & vbCrLf & "    <style type=""text/css"">" & vbCrLf & "       " & vbCrLf & "       " & vbCrLf & "    </style>" & vbCrLf & vbCrLf & vbCrLf))
+            parser.AddParsedSubObject(New LiteralControl("    <script src=""../JS/lib/jquery.min.js"" type=""text/javascript""></script>" & vbCrLf &
+                "    <script src=""../JS/lib/jquery-ui.min.js"" type=""text/javascript""></script>" & vbCrLf &
+                "    <script src=""../JS/lib/dataTables.min.js"" type=""text/javascript""></script>" & vbCrLf &
+                "    <script src=""../JS/OpeningCash.js"" type=""text/javascript""></script>" & vbCrLf))
             Return head
         End Function
 

@@ -21,6 +21,10 @@
     </style>
 
 
+    <script src="../JS/lib/jquery.min.js" type="text/javascript"></script>
+    <script src="../JS/lib/jquery-ui.min.js" type="text/javascript"></script>
+    <script src="../JS/lib/dataTables.min.js" type="text/javascript"></script>
+    <script src="../JS/OpeningCash.js" type="text/javascript"></script>
 </head>
 <body>
     <form id="form1" runat="server">
