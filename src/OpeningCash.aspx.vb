@@ -49,16 +49,21 @@ Partial Public Class IP_OpeningCash
             Dim t As Boolean
             Dim Dt As DataTable
             Dim Date1 As New Date
-            _genFun.ConvertToDate(dateTxt.Value, Date1, "dd/MM/yyyy")
-            t = obj.UpdateOpeningCash(Convert.ToDouble(AmountTxt.Value), slnoTxt.Value, Date1)
+            Dim amount As Double
+            If Not _genFun.ConvertToDate(dateTxt.Value, Date1, "dd/MM/yyyy") OrElse Not Double.TryParse(AmountTxt.Value, amount) Then
+                ScriptManager.RegisterClientScriptBlock(Me, Me.GetType(), "getscript", "setPageNation()", True)
+                _genFun.RunScript(Me, "ShowError('Warning','Invalid Date or Amount');", False)
+                Exit Sub
+            End If
+            t = obj.UpdateOpeningCash(amount, slnoTxt.Value, Date1)
             Dt = obj.FetchFullIPCash()
             rptIPCashSearch.DataSource = Dt
             rptIPCashSearch.DataBind()
-            ' After a successful update the form is reset to today's date and a zero amount.
+            ' After the update the form is reset to today's date and a zero amount.
             dateTxt.Value = DateTime.Now.Date.ToString("dd/MM/yyyy")
             AmountTxt.Value = "0"
             ScriptManager.RegisterClientScriptBlock(Me, Me.GetType(), "getscript", "setPageNation()", True)
-            _genFun.RunScript(Me, "ShowError('Info','Updated Successfully');", False)
+            _genFun.RunScript(Me, If(t, "ShowError('Info','Updated Successfully');", "ShowError('Warning','Cannot be updated');"), False)
         Else
             ScriptManager.RegisterClientScriptBlock(Me, Me.GetType(), "getscript", "setPageNation()", True)
             _genFun.RunScript(Me, "ShowError('Warning','Deleted entry cannot be updated');", False)
@@ -74,7 +79,12 @@ Partial Public Class IP_OpeningCash
         Dim obj As New OpeningCashBLL
         Dim dta As New DataTable
         Dim Date1 As New Date
-        _genFun.ConvertToDate(dateTxt.Value, Date1, "dd/MM/yyyy")
+        Dim amount As Double
+        If Not _genFun.ConvertToDate(dateTxt.Value, Date1, "dd/MM/yyyy") OrElse Not Double.TryParse(AmountTxt.Value, amount) Then
+            ScriptManager.RegisterClientScriptBlock(Me, Me.GetType(), "getscript", "setPageNation()", True)
+            _genFun.RunScript(Me, "ShowError('Warning','Invalid Date or Amount');", False)
+            Exit Sub
+        End If
         ' The duplicate check uses the parsed date and the session user. Any returned row refuses
         ' the save.
         dta = obj.validateFullIPCash(Date1, Session("UserCode").ToString())
@@ -84,14 +94,14 @@ Partial Public Class IP_OpeningCash
             If chidden.Value = "" Then
                 Dim t As Boolean
                 Dim Dt As DataTable
-                t = obj.SaveOpeningCash(Convert.ToDouble(AmountTxt.Value), Session("UserCode").ToString(), slnoTxt.Value, Date1, Session("IpCounter").ToString(), Session("HoCode").ToString())
+                t = obj.SaveOpeningCash(amount, Session("UserCode").ToString(), slnoTxt.Value, Date1, Session("IpCounter").ToString(), Session("HoCode").ToString())
                 Dt = obj.FetchFullIPCash()
                 rptIPCashSearch.DataSource = Dt
                 rptIPCashSearch.DataBind()
                 dateTxt.Value = DateTime.Now.Date.ToString("dd/MM/yyyy")
                 AmountTxt.Value = "0"
                 ScriptManager.RegisterClientScriptBlock(Me, Me.GetType(), "getscript", "setPageNation()", True)
-                _genFun.RunScript(Me, "ShowError('Info','Saved Successfully');", False)
+                _genFun.RunScript(Me, If(t, "ShowError('Info','Saved Successfully');", "ShowError('Warning','Cannot be saved');"), False)
             Else
                 ScriptManager.RegisterClientScriptBlock(Me, Me.GetType(), "getscript", "setPageNation()", True)
                 _genFun.RunScript(Me, "ShowError('Warning','Deleted entry cant be updated');", False)
@@ -125,9 +135,9 @@ Partial Public Class IP_OpeningCash
             _genFun.RunScript(Me, "ShowError('Warning','Not permitted');", False)
             Exit Sub
         End If
-        ' A non-empty LblMsg is treated as already deleted. An empty slnoTxt means no entry is
-        ' selected, so nothing is cancelled.
-        If LblMsg.InnerHtml = "" Then
+        ' A non-empty chidden (a cancelled entry is selected) is treated as already deleted. An empty
+        ' slnoTxt means no entry is selected, so nothing is cancelled.
+        If chidden.Value = "" Then
             If slnoTxt.Value <> "" Then
                 Dim obj As New OpeningCashBLL
                 Dim t As Boolean
@@ -138,7 +148,7 @@ Partial Public Class IP_OpeningCash
                 rptIPCashSearch.DataBind()
                 dateTxt.Value = DateTime.Now.Date.ToString("dd/MM/yyyy")
                 AmountTxt.Value = "0"
-                _genFun.RunScript(Me, "ShowError('Info','Deleted Successfully');", False)
+                _genFun.RunScript(Me, If(t, "ShowError('Info','Deleted Successfully');", "ShowError('Warning','Cannot be deleted');"), False)
                 ScriptManager.RegisterClientScriptBlock(Me, Me.GetType(), "getscript", "setPageNation()", True)
             Else
                 ScriptManager.RegisterClientScriptBlock(Me, Me.GetType(), "getscript", "setPageNation()", True)

@@ -34,6 +34,11 @@ Public Class OpeningCashTests
         Assert.Equal("1250.75", row("opamnthidden"))
         Assert.Equal("Cashier", row("usnamehidden"))
         Assert.Equal("N", row("cancelhidden"))
+
+        screen.Click("SaveBtn", OpeningCashScreen.NewDate(), "")
+        Assert.Equal("Invalid Date or Amount", screen.Message)
+        screen.Click("SaveBtn", "", "10")
+        Assert.Equal("Invalid Date or Amount", screen.Message)
     End Sub
 
     <Fact>
@@ -63,6 +68,11 @@ Public Class OpeningCashTests
         Assert.Equal("Updated Successfully", screen.Message)
         Assert.Null(screen.Row(day))
         Assert.Equal("175.50", screen.Row(newDay)("opamnthidden"))
+
+        screen.Click("UpdateBtn", newDay, "abc", slno)
+        Assert.Equal("Invalid Date or Amount", screen.Message)
+        screen.Click("UpdateBtn", newDay, "1")
+        Assert.Equal("Cannot be updated", screen.Message)
     End Sub
 
     <Fact>

@@ -26,7 +26,7 @@ function NewCal(id, format) {
 
 $(setPageNation);
 
-// A cancelled entry ("C") puts a value into chidden, which the Save and Update handlers refuse.
+// A cancelled entry ("C") puts a value into chidden, which the Save, Update and Delete handlers refuse.
 $(document).on('click', '#tblsearch tbody tr', function () {
     var row = $(this);
     $('#slnoTxt').val(row.find('#opslnohiddden').val());
