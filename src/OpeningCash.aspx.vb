@@ -115,7 +115,7 @@ Partial Public Class IP_OpeningCash
     ''' unchecked one. Both are disabled.
     ''' </summary>
     Public Function chekcancel(ByVal OPC_CANCEL As Object) As String
-        Dim mystring, myaction As String
+        Dim myaction As String
         If OPC_CANCEL.ToString = "" Then
             myaction = ""
         Else
@@ -126,8 +126,7 @@ Partial Public Class IP_OpeningCash
                 myaction = "<input type='checkbox' runat='server' disabled='disabled'/>"
             End If
         End If
-        mystring = myaction
-        Return mystring
+        Return myaction
     End Function
     Protected Sub DeleteBtn_Click(sender As Object, e As EventArgs) Handles DeleteBtn.Click
         If _rights Is Nothing OrElse Not _rights.Delete = True Then

@@ -1,5 +1,5 @@
 ''' <summary>
-''' One test a job of the Opening Cash screen, then the rules that the jobs rest on. Each test
+''' A test for each action of the Opening Cash screen, then the rules that the actions rest on. Each test
 ''' works on dates of its own, so none depends on another's data or order.
 ''' </summary>
 Public Class OpeningCashTests
